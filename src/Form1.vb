@@ -23,9 +23,9 @@ Public Class Form1
         'mise en forme de "ImagesMixer"
         On Error Resume Next
         Dim path_Ex_Mixer As String = System.Environment.GetCommandLineArgs()(0)
-        ' This keeps everything up to the last backslash, plus the backslash: "D:\app\x.exe" gives
-        ' "D:\app\".
-        Dim repertoire_exedir As String = path_Ex_Mixer.Substring(0, path_Ex_Mixer.LastIndexOf("\"c)) & "\"
+        ' This keeps everything up to the last path separator, plus the separator: "D:\app\x.exe"
+        ' gives "D:\app\".
+        Dim repertoire_exedir As String = path_Ex_Mixer.Substring(0, path_Ex_Mixer.LastIndexOf(IO.Path.DirectorySeparatorChar)) & IO.Path.DirectorySeparatorChar
         'crée le répertoire temp s'il nbestpas présent
         If IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.Temp) = False Then
             Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.Temp)
@@ -369,9 +369,9 @@ Public Class Form1
                 ' is an existing file.
                 If File.Exists(oPath) Then
                     'constitution des repertoires temporaires pour l'affichage
-                    Repertoire_des = My.Computer.FileSystem.SpecialDirectories.Desktop & "\ImagesMixer\"
-                    Repertoire_out = My.Computer.FileSystem.SpecialDirectories.Desktop & "\ImagesMixer\out\"
-                    Repertoire_gif = My.Computer.FileSystem.SpecialDirectories.Desktop & "\ImagesMixer\gif\"
+                    Repertoire_des = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "ImagesMixer") & IO.Path.DirectorySeparatorChar
+                    Repertoire_out = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "ImagesMixer", "out") & IO.Path.DirectorySeparatorChar
+                    Repertoire_gif = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "ImagesMixer", "gif") & IO.Path.DirectorySeparatorChar
                     If Directory.Exists(Repertoire_gif) Then
                         ' This runs before any frame of this batch is written, and uses the same
                         ' folder and .jpg pattern later given to convertir_AnimGIF.
@@ -641,8 +641,8 @@ Public Class Form1
     Private Sub SetWallpaper(ByVal ipath As String)
         Try
             If File.Exists(ipath) Then
-                Dim i As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\ImagesMixer.Wallpaper.bmp"
-                Dim s As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\wallpaper.bmp"
+                Dim i As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "ImagesMixer.Wallpaper.bmp")
+                Dim s As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "wallpaper.bmp")
                 Dim img As Image
                 Dim regkey As Microsoft.Win32.RegistryKey
                 regkey = Registry.CurrentUser.OpenSubKey("Control Panel\\Desktop", True)

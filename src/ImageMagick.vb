@@ -228,7 +228,7 @@ Module ImageMagick
 
             ' Redimensionne l'image source
             Dim my_size As String = Size_Image(source)
-            Call image_convert("""" & source & """ -resize " & my_size & " """ & destination)
+            Call image_convert("""" & source & """ -resize " & my_size & " """ & destination & """")
             Application.DoEvents()
 
             ' Récupère la largeur et la hauteur du tag
@@ -249,7 +249,7 @@ Module ImageMagick
                 H_Image = CInt(H_Image * tag_size / 100)
                 my_size = W_Image & "x" & H_Image
                 ' The same temp file is reused on every call.
-                Dim Fich_Tag As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\TAG.png"
+                Dim Fich_Tag As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "TAG.png")
                 ' Below 100 the tag keeps its ratio inside the box. At 100 or more it is stretched
                 ' to cover the whole image.
                 If CInt(tag_size) < 100 Then
@@ -260,8 +260,8 @@ Module ImageMagick
 
                 ' Traitement de la transprence du trgi
                 If My.Settings.Opacity > 1 Then
-                    temp1 = IO.Path.GetDirectoryName(Fich_Tag) & "\" & IO.Path.GetFileNameWithoutExtension(Fich_Tag) & "_temp1.png"
-                    temp2 = IO.Path.GetDirectoryName(Fich_Tag) & "\" & IO.Path.GetFileNameWithoutExtension(Fich_Tag) & "_temp2.png"
+                    temp1 = IO.Path.GetDirectoryName(Fich_Tag) & IO.Path.DirectorySeparatorChar & IO.Path.GetFileNameWithoutExtension(Fich_Tag) & "_temp1.png"
+                    temp2 = IO.Path.GetDirectoryName(Fich_Tag) & IO.Path.DirectorySeparatorChar & IO.Path.GetFileNameWithoutExtension(Fich_Tag) & "_temp2.png"
                     Call image_convert("""" & Fich_Tag & """ -fill none -draw ""matte 0,0 point"" """ & temp1 & """")
                     If My.Settings.b_change_color Then
                         ' Pixels close to Color_RGB become transparent.
@@ -296,7 +296,7 @@ Module ImageMagick
             ' A negative angle rotates counter-clockwise. The transparent background fills the
             ' corners the rotation adds.
             Dim my_rotation As String = "-rotate -" & 45
-            ilogo_45 = My.Computer.FileSystem.SpecialDirectories.Desktop & "\ImagesMixer\Watermark\" & System.IO.Path.GetFileNameWithoutExtension(Source_path) & "_45.png"
+            ilogo_45 = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "ImagesMixer", "Watermark", System.IO.Path.GetFileNameWithoutExtension(Source_path) & "_45.png")
             ' The Watermark folder must exist before convert writes into it.
             Call Creation_repertoire(IO.Path.GetDirectoryName(ilogo_45))
             Call image_convert("""" & Source_path & """ -background transparent " & my_rotation & " """ & ilogo_45 & """")
