@@ -702,10 +702,9 @@ Public Class Form1
             'chargement de l'image
             Form3.PictureBox1.Image = System.Drawing.Image.FromFile(FichierSource)
             'Mesure de l'image
-            Largeur_Source = CInt(Form3.PictureBox1.Width)
-            ' In AutoSize mode the PictureBox follows the loaded image, so its size serves as the
-            ' source size.
-            Hauteur_Source = CInt(Form3.PictureBox1.Height)
+            Largeur_Source = CInt(Form3.PictureBox1.Image.Width)
+            ' The loaded image's own size serves as the source size.
+            Hauteur_Source = CInt(Form3.PictureBox1.Image.Height)
 
             ' In portrait the height is matched to the screen. In landscape, the side that makes
             ' the image cover the screen is matched. With a 1920x1080 screen, 1000x2000 becomes

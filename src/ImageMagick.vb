@@ -195,15 +195,15 @@ Module ImageMagick
     ''' Donne la taille d'une image
     ''' </remarks>
     Public Function Size_Image(ByVal FichierSource As String) As String
-        ' With AutoSize, the box takes the image's pixel size. Returns "WxH", or Nothing after a
-        ' message box if loading fails.
+        ' Returns the loaded image's pixel size as "WxH", or Nothing after a message box if loading
+        ' fails.
         Try
             Form4.PictureBox1.Visible = False
             Form4.PictureBox1.SizeMode = PictureBoxSizeMode.AutoSize
             Form4.PictureBox1.Image = Image.FromFile(FichierSource)
             Dim W, H As Integer
-            W = Form4.PictureBox1.Width
-            H = Form4.PictureBox1.Height
+            W = Form4.PictureBox1.Image.Width
+            H = Form4.PictureBox1.Image.Height
             Dim T_Image As String = W & "x" & H
 
             ' Libérer les ressources

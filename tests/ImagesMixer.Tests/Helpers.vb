@@ -5,8 +5,10 @@ Imports System.Drawing.Imaging
 
 ''' <summary>Opens Form1 as the program does and acts on it as a user would.</summary>
 Module Helpers
-    Function OpenForm1() As Form1
+    ''' <summary>Starts from the default settings; saved sets a test's own saved choices first.</summary>
+    Function OpenForm1(Optional ByVal saved As Action(Of Global.ImagesMixer.My.MySettings) = Nothing) As Form1
         Global.ImagesMixer.My.MySettings.Default.Reset()
+        If saved IsNot Nothing Then saved(Global.ImagesMixer.My.MySettings.Default)
         Dim f As New Form1()
         f.Show()
         Application.DoEvents()
@@ -16,9 +18,13 @@ Module Helpers
         Return f
     End Function
 
+    ''' <summary>Raises an event of a control as a user's action would, e.g. Raise(box, "OnClick", EventArgs.Empty).</summary>
+    Sub Raise(ByVal target As Control, ByVal onEvent As String, ByVal args As EventArgs)
+        target.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {args})
+    End Sub
+
     Sub Drop(ByVal target As Control, ByVal ParamArray files() As String)
-        Dim args As New DragEventArgs(New DataObject(DataFormats.FileDrop, files), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
-        GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {args})
+        Raise(target, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, files), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
     End Sub
 
     Function NewFolder() As String
@@ -35,5 +41,19 @@ Module Helpers
             bmp.Save(file, format)
         End Using
         Return file
+    End Function
+End Module
+
+Module ImageInfo
+    ''' <summary>What ImageMagick's identify prints for format (a -format string such as "%m %w %h").</summary>
+    Function Identify(ByVal file As String, ByVal format As String) As String
+        Dim info As New ProcessStartInfo("identify", "-format """ & format & """ """ & file & """")
+        info.UseShellExecute = False
+        info.RedirectStandardOutput = True
+        Using p As Process = Process.Start(info)
+            Dim text As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return text
+        End Using
     End Function
 End Module
