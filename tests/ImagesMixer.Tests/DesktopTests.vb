@@ -1,0 +1,79 @@
+Imports System.Drawing.Imaging
+Imports Microsoft.Win32
+
+''' <summary>Wallpaper and destination folder, through the desktop stand-ins that stubs/desktop.sh sets up.</summary>
+Public Class DesktopTests
+    Private ReadOnly source As String = NewFolder()
+
+    Private Function Wallpaper(ByVal style As Integer, ByVal w As Integer, ByVal h As Integer) As RegistryKey
+        Using key As RegistryKey = Registry.CurrentUser.OpenSubKey("Control Panel\\Desktop", True)
+            key.SetValue("WallpaperStyle", "x")
+            key.SetValue("TileWallpaper", "x")
+        End Using
+        Dim f As Form1 = OpenForm1()
+        Try
+            f.CheckBox_Wallpaper.Checked = True
+            f.ComboBox_Wallpaper.SelectedIndex = style
+            Drop(f.Button_Select, MakeImage(Path.Combine(source, "w.png"), w, h, Color.Teal, ImageFormat.Png))
+            f.Button_Mixer.PerformClick()
+        Finally
+            f.Dispose()
+        End Try
+        Return Registry.CurrentUser.OpenSubKey("Control Panel\\Desktop")
+    End Function
+
+    Private Function Fitted() As Size
+        Using img As Image = Image.FromFile(Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "ImagesMixer.Wallpaper.bmp"))
+            Return img.Size
+        End Using
+    End Function
+
+    <Fact>
+    Sub WallpaperOptimised_FittedToScreen()
+        Dim screen As Size = Windows.Forms.Screen.PrimaryScreen.Bounds.Size
+        Using key As RegistryKey = Wallpaper(0, 100, 200)
+            Assert.Equal("0", key.GetValue("WallpaperStyle"))
+            Assert.Equal("0", key.GetValue("TileWallpaper"))
+        End Using
+        Assert.Equal(New Size(screen.Height \ 2, screen.Height), Fitted())
+
+        Wallpaper(0, screen.Width * 4, screen.Height).Dispose()
+        Assert.Equal(New Size(screen.Width * 4, screen.Height), Fitted())
+    End Sub
+
+    <Fact>
+    Sub WallpaperStretched_StyleTwo()
+        Using key As RegistryKey = Wallpaper(2, 40, 30)
+            Assert.Equal("2", key.GetValue("WallpaperStyle"))
+            Assert.Equal("0", key.GetValue("TileWallpaper"))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub OpenDestination_HandsFolderToExplorer()
+        ' An explorer.exe ahead of the stand-in on PATH notes the folder it was handed.
+        Dim bin As String = NewFolder()
+        Dim explorer As String = Path.Combine(bin, "explorer.exe")
+        File.WriteAllText(explorer, "#!/bin/sh" & vbLf & "echo ""$1"" > """ & bin & "/opened""" & vbLf)
+        Process.Start("chmod", "+x """ & explorer & """").WaitForExit()
+        Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & Path.PathSeparator & oldPath)
+        Dim f As Form1 = OpenForm1()
+        Try
+            f.CheckBox_Renommer.Checked = True
+            Drop(f.Button_Select, MakeImage(Path.Combine(source, "o.png"), 4, 4, Color.Teal, ImageFormat.Png))
+            f.Button_Mixer.PerformClick()
+            Assert.True(f.Button_Out.Enabled)
+            f.Button_Out.PerformClick()
+            Dim opened As String = Path.Combine(bin, "opened")
+            For i As Integer = 1 To 50
+                If File.Exists(opened) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Equal(Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "ImagesMixer") & Path.DirectorySeparatorChar, File.ReadAllText(opened).TrimEnd())
+        Finally
+            Environment.SetEnvironmentVariable("PATH", oldPath)
+            f.Dispose()
+        End Try
+    End Sub
+End Class
