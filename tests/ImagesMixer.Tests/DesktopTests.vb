@@ -14,8 +14,7 @@ Public Class DesktopTests
         Try
             f.CheckBox_Wallpaper.Checked = True
             f.ComboBox_Wallpaper.SelectedIndex = style
-            Drop(f.Button_Select, MakeImage(Path.Combine(source, "w.png"), w, h, Color.Teal, ImageFormat.Png))
-            f.Button_Mixer.PerformClick()
+            Run(f, MakeImage(Path.Combine(source, "w.png"), w, h, Color.Teal, ImageFormat.Png))
         Finally
             f.Dispose()
         End Try
@@ -61,8 +60,7 @@ Public Class DesktopTests
         Dim f As Form1 = OpenForm1()
         Try
             f.CheckBox_Renommer.Checked = True
-            Drop(f.Button_Select, MakeImage(Path.Combine(source, "o.png"), 4, 4, Color.Teal, ImageFormat.Png))
-            f.Button_Mixer.PerformClick()
+            Run(f, MakeImage(Path.Combine(source, "o.png"), 4, 4, Color.Teal, ImageFormat.Png))
             Assert.True(f.Button_Out.Enabled)
             f.Button_Out.PerformClick()
             Dim opened As String = Path.Combine(bin, "opened")

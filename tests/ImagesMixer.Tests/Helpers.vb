@@ -27,6 +27,12 @@ Module Helpers
         Raise(target, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, files), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
     End Sub
 
+    ''' <summary>Drops the files on the select button, then clicks the Mixer button.</summary>
+    Sub Run(ByVal f As Form1, ByVal ParamArray files() As String)
+        Drop(f.Button_Select, files)
+        f.Button_Mixer.PerformClick()
+    End Sub
+
     Function NewFolder() As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "ImagesMixerTests", Path.GetRandomFileName())
         Directory.CreateDirectory(dir)

@@ -10,11 +10,6 @@ Public Class ImageJobTests
         If Directory.Exists(desk) Then Directory.Delete(desk, True)
     End Sub
 
-    Private Sub Run(ByVal f As Form1, ByVal ParamArray files() As String)
-        Drop(f.Button_Select, files)
-        f.Button_Mixer.PerformClick()
-    End Sub
-
     Private Function Image(ByVal name As String, ByVal w As Integer, ByVal h As Integer, Optional ByVal colour As String = "White") As String
         Return MakeImage(Path.Combine(source, name), w, h, Color.FromName(colour), ImageFormat.Png)
     End Function
