@@ -208,7 +208,7 @@ Public Class Form1
 
                 ' Subfolders are searched too. The array grows by one slot per accepted file, so
                 ' there is always one spare slot at the end; it is trimmed after the loop. With no
-                ' accepted file, nb_ipath ends at -1 and ipath becomes empty.
+                ' accepted file, ipath keeps its one Nothing entry.
                 For Each ifichier In Directory.GetFiles(path, "*", opt)
                     If Extention_OK(ifichier) Then
 
@@ -226,8 +226,10 @@ Public Class Form1
                         End If
                     End If
                 Next ifichier
-                nb_ipath = nb_ipath - 1
-                ReDim Preserve ipath(nb_ipath)
+                If nb_ipath > 0 Then
+                    nb_ipath = nb_ipath - 1
+                    ReDim Preserve ipath(nb_ipath)
+                End If
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -515,9 +517,9 @@ Public Class Form1
 
                             img_convert2 = Repertoire_gif & nom_image & ".jpg"
 
-                            ' Frames are taken from oPath2 only when resizing is on; otherwise
-                            ' they come from the source file.
-                            If CheckBox_Redim.Checked = True Then
+                            ' Frames are taken from oPath2 when a step wrote it; otherwise they
+                            ' come from the source file.
+                            If CheckBox_Convert.Checked = True Or CheckBox_Redim.Checked = True Or CheckBox_Filigrane.Checked = True Then
                                 img_convert = oPath2
                             Else
                                 img_convert = oPath
@@ -535,7 +537,7 @@ Public Class Form1
                                 ' value.
                                 oPath = oPath2
                             Else
-                                oPath = ipath(0)
+                                oPath = ipath(index)
                             End If
                             ToolStripStatusLabel_Etat.Text = lang(9) & " : " & Path.GetFileName(oPath)
                             Application.DoEvents()
@@ -655,6 +657,7 @@ Public Class Form1
                         ' SystemParametersInfo action 20 sets the desktop wallpaper; flags 3 write
                         ' the change to the user profile and broadcast it. The "Optimiser" choice
                         ' stops here with the screen-fitted bitmap.
+                        regkey.Close()
                         SystemParametersInfo(20, 0, i, 3)
                         Exit Sub
                     Case 1
@@ -670,6 +673,7 @@ Public Class Form1
                         regkey.SetValue("WallpaperStyle", "0")
                         regkey.SetValue("TileWallpaper", "0")
                 End Select
+                regkey.Close()
 
                 ' A BMP copy is written to Temp and the loaded image is disposed before the call,
                 ' which releases the source file.
@@ -754,7 +758,8 @@ Public Class Form1
             Form3.PictureBox2.Image.Save(FichierDestination, System.Drawing.Imaging.ImageFormat.Bmp)
 
             'relacher les ressources
-            bmpImage = Nothing
+            bmpImage.Dispose()
+            bmpGraph.Dispose()
             bmpNew = Nothing
             Form3.PictureBox1.Image.Dispose()
             Form3.PictureBox2.Image.Dispose()
@@ -768,8 +773,11 @@ Public Class Form1
     Public Sub Afficher_Miniature_image(ByVal nomfichier As String)
         Try
             If File.Exists(nomfichier) And Extention_OK(nomfichier) Then
-                ' Image.FromFile keeps the logo file locked while the image is shown.
+                ' Image.FromFile keeps the logo file locked while the image is shown; the image
+                ' shown before is released.
+                Dim ancienne As Image = PictureBox_Logo.Image
                 PictureBox_Logo.Image = Image.FromFile(nomfichier)
+                If ancienne IsNot Nothing Then ancienne.Dispose()
             End If
 
         Catch ex As Exception
@@ -927,6 +935,7 @@ Public Class Form1
             ' Extention_OK accepts it.
             ilogo = ipath(0)
             Afficher_Miniature_image(ilogo)
+            CheckBox_45.Checked = False
 
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -6,7 +6,9 @@ Public Class Form2
     Sub Afficher_Miniature_image()
         Try
             If IO.File.Exists(Fich_Anim_Gif) Then
+                Dim ancienne As Image = PictureBox_Gif.Image
                 PictureBox_Gif.Image = Image.FromFile(Fich_Anim_Gif)
+                If ancienne IsNot Nothing Then ancienne.Dispose()
                 Dim W, H As Integer
                 Dim T_Image As String = Size_Image(Fich_Anim_Gif)
                 Dim T_Imag() As String = Split(T_Image, "x")

@@ -124,7 +124,7 @@ Module ImageMagick
             ' forever.
             Call image_convert("-delay " & delay & " -loop 0 """ & Repertoire & "*" & ext_img & """ """ & Repertoire & nom_gif & """")
             ' Runs only after convert has exited, because image_convert waits.
-            Call Effacer_repertoire(Repertoire, "*.jpg")
+            Call Effacer_repertoire(Repertoire, "*" & ext_img)
             ' Set even when no GIF was written; Form2 checks that the file exists.
             Fich_Anim_Gif = Repertoire & nom_gif
         Catch ex As Exception
@@ -182,7 +182,8 @@ Module ImageMagick
             Form3.PictureBox2.Image = Img_sortie
             ' Sauvegarder l'image
             Form3.PictureBox2.Image.Save(FichierDestination, System.Drawing.Imaging.ImageFormat.Png)
-            bmpimage = Nothing
+            bmpimage.Dispose()
+            g.Dispose()
             Img_sortie = Nothing
             ' Libérer les ressources
             Form3.PictureBox1.Image.Dispose()

@@ -184,13 +184,16 @@ Module Module1
     Sub Effacer_repertoire(ByVal ipath As String, ByVal ext As String)
         Dim FILE_NAME As String
         Dim SearchOption As IO.SearchOption
-        ' Any error is swallowed, so deletion stops at the first file that fails, with no notice.
+        ' Any error is swallowed: a file that cannot be deleted is skipped, with no notice.
         Try
             If System.IO.Directory.Exists(ipath) Then
                 SearchOption = IO.SearchOption.TopDirectoryOnly
                 For Each FILE_NAME In IO.Directory.GetFiles(ipath, ext, SearchOption)
                     If System.IO.File.Exists(FILE_NAME) Then
-                        System.IO.File.Delete(FILE_NAME)
+                        Try
+                            System.IO.File.Delete(FILE_NAME)
+                        Catch ex As Exception
+                        End Try
                     End If
                 Next
             End If

@@ -49,6 +49,25 @@ Public Class DesktopTests
     End Sub
 
     <Fact>
+    Sub WallpaperCentred_RenameOnlyTakesEachImage()
+        Dim f As Form1 = OpenForm1()
+        Try
+            f.CheckBox_Wallpaper.Checked = True
+            f.ComboBox_Wallpaper.SelectedIndex = 1
+            f.CheckBox_Renommer.Checked = True
+            Run(f, MakeImage(Path.Combine(source, "a.png"), 10, 10, Color.Red, ImageFormat.Png),
+                MakeImage(Path.Combine(source, "b.png"), 20, 10, Color.Teal, ImageFormat.Png))
+        Finally
+            f.Dispose()
+        End Try
+        Dim outDir As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "ImagesMixer", "out")
+        Assert.Equal("20x10", Identify(Path.Combine(outDir, "img_002.png"), "%wx%h"))
+        Using img As Image = Image.FromFile(Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "wallpaper.bmp"))
+            Assert.Equal(New Size(20, 10), img.Size)
+        End Using
+    End Sub
+
+    <Fact>
     Sub OpenDestination_HandsFolderToExplorer()
         ' An explorer.exe ahead of the stand-in on PATH notes the folder it was handed.
         Dim bin As String = NewFolder()

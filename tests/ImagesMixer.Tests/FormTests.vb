@@ -80,6 +80,12 @@ Public Class FormTests
 
             Drop(f.Button_Select, dir)
             Assert.Equal("0/3", f.ToolStripStatusLabel_Nb.Text)
+
+            ' A folder without any accepted image leaves one empty entry, as a drop of such files does.
+            Dim empty As String = NewFolder()
+            File.WriteAllText(Path.Combine(empty, "notes.txt"), "x")
+            Drop(f.Button_Select, empty)
+            Assert.Equal("0/0", f.ToolStripStatusLabel_Nb.Text)
         Finally
             f.Dispose()
         End Try
@@ -97,6 +103,10 @@ Public Class FormTests
             Dim preview As Image = f.PictureBox_Logo.Image
             Drop(f.PictureBox_Logo, dir)
             Assert.Same(preview, f.PictureBox_Logo.Image)
+
+            f.CheckBox_45.Checked = True
+            Drop(f.PictureBox_Logo, logo)
+            Assert.False(f.CheckBox_45.Checked)
         Finally
             f.Dispose()
         End Try

@@ -173,19 +173,25 @@ Public Class ImageJobTests
 
     <Fact>
     Sub AnimatedGif_CombinesFramesAndViewerOpensAtItsSize()
-        Dim f As Form1 = OpenForm1()
+        Dim f As Form1 = Watermark(Image("logo.png", 20, 20, "Red"), 1, 0, 1)
         Try
             f.CheckBox_AnimGIF.Checked = True
-            Run(f, Image("1.png", 30, 20, "Red"), Image("2.png", 30, 20, "Green"), Image("3.png", 30, 20, "Blue"))
+            Run(f, Image("1.png", 200, 100), Image("2.png", 200, 100, "Green"), Image("3.png", 200, 100, "Blue"))
             Dim gifDir As String = Path.Combine(desk, "gif")
             Assert.Empty(Directory.GetFiles(gifDir, "*.jpg"))
             Dim gif As String = Directory.GetFiles(gifDir, "*.gif").Single()
             Assert.Equal("150 150 150 ", Identify(gif, "%T "))
+            ' The frames carry the watermark.
+            Assert.Equal("1", Identify(gif & "[0]", "%[fx:p{10,10}.r>0.7 && p{10,10}.g<0.3]"))
 
             Assert.True(f.ImageGIFToolStripMenuItem.Enabled)
             f.ImageGIFToolStripMenuItem.PerformClick()
             Dim viewer As Form2 = Application.OpenForms.OfType(Of Form2)().Single()
-            Assert.Equal(New Size(30, 20), viewer.PictureBox_Gif.Size)
+            Assert.Equal(New Size(200, 100), viewer.PictureBox_Gif.Size)
+            ' Showing it again releases the image shown before.
+            Dim shown As Image = viewer.PictureBox_Gif.Image
+            f.ImageGIFToolStripMenuItem.PerformClick()
+            Assert.Throws(Of ArgumentException)(Function() shown.Width)
             viewer.Close()
         Finally
             f.Dispose()
