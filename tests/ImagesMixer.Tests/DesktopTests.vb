@@ -5,7 +5,8 @@ Imports Microsoft.Win32
 Public Class DesktopTests
     Private ReadOnly source As String = NewFolder()
 
-    Private Function Wallpaper(ByVal style As Integer, ByVal w As Integer, ByVal h As Integer) As RegistryKey
+    ''' <summary>Runs the wallpaper step, with or without renaming, on one teal image of each size.</summary>
+    Private Function Wallpaper(ByVal style As Integer, ByVal rename As Boolean, ByVal ParamArray sizes() As Size) As RegistryKey
         Using key As RegistryKey = Registry.CurrentUser.OpenSubKey("Control Panel\\Desktop", True)
             key.SetValue("WallpaperStyle", "x")
             key.SetValue("TileWallpaper", "x")
@@ -14,7 +15,8 @@ Public Class DesktopTests
         Try
             f.CheckBox_Wallpaper.Checked = True
             f.ComboBox_Wallpaper.SelectedIndex = style
-            Run(f, MakeImage(Path.Combine(source, "w.png"), w, h, Color.Teal, ImageFormat.Png))
+            f.CheckBox_Renommer.Checked = rename
+            Run(f, sizes.Select(Function(s, i) MakeImage(Path.Combine(source, "w" & i & ".png"), s.Width, s.Height, Color.Teal, ImageFormat.Png)).ToArray())
         Finally
             f.Dispose()
         End Try
@@ -30,19 +32,19 @@ Public Class DesktopTests
     <Fact>
     Sub WallpaperOptimised_FittedToScreen()
         Dim screen As Size = Windows.Forms.Screen.PrimaryScreen.Bounds.Size
-        Using key As RegistryKey = Wallpaper(0, 100, 200)
+        Using key As RegistryKey = Wallpaper(0, False, New Size(100, 200))
             Assert.Equal("0", key.GetValue("WallpaperStyle"))
             Assert.Equal("0", key.GetValue("TileWallpaper"))
         End Using
         Assert.Equal(New Size(screen.Height \ 2, screen.Height), Fitted())
 
-        Wallpaper(0, screen.Width * 4, screen.Height).Dispose()
+        Wallpaper(0, False, New Size(screen.Width * 4, screen.Height)).Dispose()
         Assert.Equal(New Size(screen.Width * 4, screen.Height), Fitted())
     End Sub
 
     <Fact>
     Sub WallpaperStretched_StyleTwo()
-        Using key As RegistryKey = Wallpaper(2, 40, 30)
+        Using key As RegistryKey = Wallpaper(2, False, New Size(40, 30))
             Assert.Equal("2", key.GetValue("WallpaperStyle"))
             Assert.Equal("0", key.GetValue("TileWallpaper"))
         End Using
@@ -50,16 +52,7 @@ Public Class DesktopTests
 
     <Fact>
     Sub WallpaperCentred_RenameOnlyTakesEachImage()
-        Dim f As Form1 = OpenForm1()
-        Try
-            f.CheckBox_Wallpaper.Checked = True
-            f.ComboBox_Wallpaper.SelectedIndex = 1
-            f.CheckBox_Renommer.Checked = True
-            Run(f, MakeImage(Path.Combine(source, "a.png"), 10, 10, Color.Red, ImageFormat.Png),
-                MakeImage(Path.Combine(source, "b.png"), 20, 10, Color.Teal, ImageFormat.Png))
-        Finally
-            f.Dispose()
-        End Try
+        Wallpaper(1, True, New Size(10, 10), New Size(20, 10)).Dispose()
         Dim outDir As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "ImagesMixer", "out")
         Assert.Equal("20x10", Identify(Path.Combine(outDir, "img_002.png"), "%wx%h"))
         Using img As Image = Image.FromFile(Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "wallpaper.bmp"))
