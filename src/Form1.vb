@@ -825,14 +825,13 @@ Public Class Form1
     End Sub
 
     Private Sub PictureBox_Logo_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox_Logo.MouseClick
-        ' MsgBox returns 6 for Yes and 7 for No; anything else, including Cancel, resets the
-        ' colour to 240,240,240.
+        ' Any answer other than Yes or No, including Cancel, resets the colour to 240,240,240.
         Try
-            Dim result As Integer = MsgBox(lang(31), MsgBoxStyle.YesNoCancel)
+            Dim result As MsgBoxResult = MsgBox(lang(31), MsgBoxStyle.YesNoCancel)
 
             Select Case result
 
-                Case 6          'swith Yes lang(31)
+                Case MsgBoxResult.Yes
                     My.Settings.b_change_color = True
                     My.Settings.Save()
                     ' The pixel is read from the rendered control, so it can come from the logo or
@@ -842,9 +841,9 @@ Public Class Form1
                     ' takes the BackColor from My.Settings and not from its arguments.
                     RGB_Color_save(Color_Selection)
                     RGB_Color_change(Color_Selection.R, Color_Selection.G, Color_Selection.B)
-                Case 7           'switch No lang(31)
+                Case MsgBoxResult.No
                     RGB_Color_change(My.Settings.Color_R, My.Settings.Color_G, My.Settings.Color_B)
-                Case Else        'switch Cancel lang(31)
+                Case Else
                     My.Settings.b_change_color = False
                     My.Settings.Color_R = 240
                     My.Settings.Color_G = 240
@@ -870,24 +869,24 @@ Public Class Form1
     Private Sub RGB_Color_change(ByVal color_R As Byte, ByVal color_G As Byte, ByVal color_B As Byte)
 
         Try
-            Dim color_98_R As String = Hex(color_R).ToString  '98
-            Dim color_98_G As String = Hex(color_G).ToString  '98
-            Dim color_98_B As String = Hex(color_B).ToString  '98
+            Dim hex_R As String = Hex(color_R)
+            Dim hex_G As String = Hex(color_G)
+            Dim hex_B As String = Hex(color_B)
 
-            If color_98_R.Length = 1 Then
-                color_98_R = "0" & color_98_R
+            If hex_R.Length = 1 Then
+                hex_R = "0" & hex_R
             End If
 
-            If color_98_G.Length = 1 Then
-                color_98_G = "0" & color_98_G
+            If hex_G.Length = 1 Then
+                hex_G = "0" & hex_G
             End If
 
-            If color_98_B.Length = 1 Then
-                color_98_B = "0" & color_98_B
+            If hex_B.Length = 1 Then
+                hex_B = "0" & hex_B
             End If
 
             ' Each channel is padded to two hex digits, so 255,8,0 gives "FF0800".
-            Color_RGB = color_98_R & color_98_G & color_98_B
+            Color_RGB = hex_R & hex_G & hex_B
             ' The back colour comes from My.Settings, not from the parameters, so callers save the
             ' colour first; the parameters only feed the hex string Color_RGB.
             PictureBox_Logo.BackColor = System.Drawing.Color.FromArgb(255, My.Settings.Color_R, My.Settings.Color_G, My.Settings.Color_B)
