@@ -706,9 +706,9 @@ Public Class Form1
             'chargement de l'image
             Form3.PictureBox1.Image = System.Drawing.Image.FromFile(FichierSource)
             'Mesure de l'image
-            Largeur_Source = CInt(Form3.PictureBox1.Image.Width)
+            Largeur_Source = Form3.PictureBox1.Image.Width
             ' The loaded image's own size serves as the source size.
-            Hauteur_Source = CInt(Form3.PictureBox1.Image.Height)
+            Hauteur_Source = Form3.PictureBox1.Image.Height
 
             ' In portrait the height is matched to the screen. In landscape, the side that makes
             ' the image cover the screen is matched. With a 1920x1080 screen, 1000x2000 becomes
@@ -717,7 +717,7 @@ Public Class Form1
             If Largeur_Source < Hauteur_Source Then
                 'portrait < H/L
                 'image portrait
-                Hauteur_Destination = CInt(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height)
+                Hauteur_Destination = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
                 Largeur_Destination = CInt(Hauteur_Destination * Largeur_Source / Hauteur_Source)
             Else
                 ' qu moins un coté superieur
@@ -726,10 +726,10 @@ Public Class Form1
 
                 If ratio_image > ratio_ecran Then
 
-                    Hauteur_Destination = CInt(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height)
+                    Hauteur_Destination = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
                     Largeur_Destination = CInt(Hauteur_Destination * Largeur_Source / Hauteur_Source)
                 Else
-                    Largeur_Destination = CInt(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width)
+                    Largeur_Destination = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width
                     Hauteur_Destination = CInt(Largeur_Destination * Hauteur_Source / Largeur_Source)
                 End If
             End If
