@@ -337,7 +337,7 @@ Public Class Form1
         Dim ext As String = Nothing
         Dim index As Integer
         Dim oPath, oPath2, nom_image, format_image, sRepertoire_CT As String
-        Dim iZoom As Integer
+        Dim iGravity As Integer
         Dim img_convert2 As String
         Dim img_convert As String
         Dim b_Anim_GIF As Boolean = False
@@ -496,16 +496,16 @@ Public Class Form1
                                 Else
                                     tag_image(ilogo, ComboBox_Filigrane_Size.Text, Magick_Gravity(1), sRepertoire_CF1, oPath2, 5, 5)
                                 End If
-                                For iZoom = 2 To 9
-                                    ToolStripStatusLabel_Etat.Text = lang(6) & " : " & Path.GetFileName(sRepertoire_CF1) & " - " & "(" & iZoom & "/9)"
+                                For iGravity = 2 To 9
+                                    ToolStripStatusLabel_Etat.Text = lang(6) & " : " & Path.GetFileName(sRepertoire_CF1) & " - " & "(" & iGravity & "/9)"
                                     Application.DoEvents()
                                     If CheckBox_45.Checked Then
-                                        tag_image(ilogo_45, ComboBox_Filigrane_Size.Text, Magick_Gravity(iZoom), oPath2, oPath2, 5, 5)
+                                        tag_image(ilogo_45, ComboBox_Filigrane_Size.Text, Magick_Gravity(iGravity), oPath2, oPath2, 5, 5)
                                     Else
-                                        tag_image(ilogo, ComboBox_Filigrane_Size.Text, Magick_Gravity(iZoom), oPath2, oPath2, 5, 5)
+                                        tag_image(ilogo, ComboBox_Filigrane_Size.Text, Magick_Gravity(iGravity), oPath2, oPath2, 5, 5)
                                     End If
 
-                                Next iZoom
+                                Next iGravity
                             End If
                         End If
 
@@ -562,12 +562,11 @@ Public Class Form1
                                                    CheckBox_Filigrane.Checked = False And CheckBox_Renommer.Checked = False And _
                                                     CheckBox_AnimGIF.Checked = True Then
                             sRepertoire_CT = Repertoire_gif & nom_image & ".jpg"
-                            Dim filename As String = sRepertoire_CT
-                            If File.Exists(filename) Then
-                                File.Delete(filename)
-                                File.Copy(oPath, filename)
+                            If File.Exists(sRepertoire_CT) Then
+                                File.Delete(sRepertoire_CT)
+                                File.Copy(oPath, sRepertoire_CT)
                             Else
-                                File.Copy(oPath, filename)
+                                File.Copy(oPath, sRepertoire_CT)
                             End If
                         End If
 
