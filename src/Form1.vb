@@ -195,11 +195,9 @@ Public Class Form1
     ''' ipath unchanged.
     ''' </summary>
     Private Sub lecture_images_repertoire(ByVal path As String)
-        Dim opt As SearchOption
         Dim icompteur As Integer
 
         Try
-            opt = SearchOption.AllDirectories
             Dim ifichier As String
             If Directory.Exists(path) Then
 
@@ -209,7 +207,7 @@ Public Class Form1
                 ' Subfolders are searched too. The array grows by one slot per accepted file, so
                 ' there is always one spare slot at the end; it is trimmed after the loop. With no
                 ' accepted file, ipath keeps its one Nothing entry.
-                For Each ifichier In Directory.GetFiles(path, "*", opt)
+                For Each ifichier In Directory.GetFiles(path, "*", SearchOption.AllDirectories)
                     If Extention_OK(ifichier) Then
 
                         ipath(nb_ipath) = ifichier
@@ -237,19 +235,15 @@ Public Class Form1
     End Sub
 
     Private Sub lecture_images_seulement(ByVal fichiers As String())
-        Dim ifichiers() As String
         Dim icompteur As Integer
         Try
             nb_ipath = 0
             ReDim ipath(nb_ipath)
 
-            ReDim ifichiers(nb_ipath)
+            For icompteur = 0 To fichiers.Length - 1
+                If Extention_OK(fichiers(icompteur)) Then
 
-            ifichiers = fichiers
-            For icompteur = 0 To ifichiers.Length - 1
-                If Extention_OK(ifichiers(icompteur)) Then
-
-                    ipath(nb_ipath) = ifichiers(icompteur)
+                    ipath(nb_ipath) = fichiers(icompteur)
                     nb_ipath = nb_ipath + 1
                     ReDim Preserve ipath(nb_ipath)
 

@@ -183,12 +183,10 @@ Module Module1
     ''' </summary>
     Sub Effacer_repertoire(ByVal ipath As String, ByVal ext As String)
         Dim FILE_NAME As String
-        Dim SearchOption As IO.SearchOption
         ' Any error is swallowed: a file that cannot be deleted is skipped, with no notice.
         Try
             If System.IO.Directory.Exists(ipath) Then
-                SearchOption = IO.SearchOption.TopDirectoryOnly
-                For Each FILE_NAME In IO.Directory.GetFiles(ipath, ext, SearchOption)
+                For Each FILE_NAME In IO.Directory.GetFiles(ipath, ext, IO.SearchOption.TopDirectoryOnly)
                     If System.IO.File.Exists(FILE_NAME) Then
                         Try
                             System.IO.File.Delete(FILE_NAME)
