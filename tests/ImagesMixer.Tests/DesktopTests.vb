@@ -11,20 +11,18 @@ Public Class DesktopTests
             key.SetValue("WallpaperStyle", "x")
             key.SetValue("TileWallpaper", "x")
         End Using
-        Dim f As Form1 = OpenForm1()
-        Try
+        Using f As Form1 = OpenForm1()
             f.CheckBox_Wallpaper.Checked = True
             f.ComboBox_Wallpaper.SelectedIndex = style
             f.CheckBox_Renommer.Checked = rename
             Run(f, sizes.Select(Function(s, i) MakeImage(Path.Combine(source, "w" & i & ".png"), s.Width, s.Height, Color.Teal, ImageFormat.Png)).ToArray())
-        Finally
-            f.Dispose()
-        End Try
+        End Using
         Return Registry.CurrentUser.OpenSubKey("Control Panel\\Desktop")
     End Function
 
-    Private Function Fitted() As Size
-        Using img As Image = Image.FromFile(Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "ImagesMixer.Wallpaper.bmp"))
+    ''' <summary>Size of the bitmap SetWallpaper wrote to Temp under name.</summary>
+    Private Function SavedSize(ByVal name As String) As Size
+        Using img As Image = Image.FromFile(Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, name))
             Return img.Size
         End Using
     End Function
@@ -36,10 +34,10 @@ Public Class DesktopTests
             Assert.Equal("0", key.GetValue("WallpaperStyle"))
             Assert.Equal("0", key.GetValue("TileWallpaper"))
         End Using
-        Assert.Equal(New Size(screen.Height \ 2, screen.Height), Fitted())
+        Assert.Equal(New Size(screen.Height \ 2, screen.Height), SavedSize("ImagesMixer.Wallpaper.bmp"))
 
         Wallpaper(0, False, New Size(screen.Width * 4, screen.Height)).Dispose()
-        Assert.Equal(New Size(screen.Width * 4, screen.Height), Fitted())
+        Assert.Equal(New Size(screen.Width * 4, screen.Height), SavedSize("ImagesMixer.Wallpaper.bmp"))
     End Sub
 
     <Fact>
@@ -55,9 +53,7 @@ Public Class DesktopTests
         Wallpaper(1, True, New Size(10, 10), New Size(20, 10)).Dispose()
         Dim outDir As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "ImagesMixer", "out")
         Assert.Equal("20x10", Identify(Path.Combine(outDir, "img_002.png"), "%wx%h"))
-        Using img As Image = Image.FromFile(Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "wallpaper.bmp"))
-            Assert.Equal(New Size(20, 10), img.Size)
-        End Using
+        Assert.Equal(New Size(20, 10), SavedSize("wallpaper.bmp"))
     End Sub
 
     <Fact>

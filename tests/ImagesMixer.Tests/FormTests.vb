@@ -3,32 +3,25 @@ Imports System.Drawing.Imaging
 Public Class FormTests
     <Fact>
     Sub Start_LabelsInSavedLanguageAndPriorityChecked()
-        Dim f As Form1 = OpenForm1(Sub(s) s.Niv_Processus = 2)
-        Try
+        Using f As Form1 = OpenForm1(Sub(s) s.Niv_Processus = 2)
             Assert.Equal("Convertir", f.CheckBox_Convert.Text)
             Assert.Equal("Fichier", f.FichierToolStripMenuItem.Text)
             Assert.True(f.FrançaisToolStripMenuItem1.Checked)
             Assert.True(f.BasToolStripMenuItem.Checked)
             Assert.False(f.NormalToolStripMenuItem.Checked)
             Assert.False(f.Button_Mixer.Enabled)
-        Finally
-            f.Dispose()
-        End Try
+        End Using
 
-        f = OpenForm1(Sub(s) s.Lng = "En")
-        Try
+        Using f As Form1 = OpenForm1(Sub(s) s.Lng = "En")
             Assert.Equal("Change", f.CheckBox_Convert.Text)
             Assert.True(f.AnglaisToolStripMenuItem1.Checked)
             Assert.True(f.NormalToolStripMenuItem.Checked)
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Sub Language_EnglishRelabelsAndFrenchComesBack()
-        Dim f As Form1 = OpenForm1()
-        Try
+        Using f As Form1 = OpenForm1()
             f.AnglaisToolStripMenuItem1.PerformClick()
             Assert.Equal("Select or drop images here ...", f.Button_Select.Text)
             Assert.Equal("File", f.FichierToolStripMenuItem.Text)
@@ -43,24 +36,19 @@ Public Class FormTests
             Assert.Equal("Fichier", f.FichierToolStripMenuItem.Text)
             Assert.Equal("En haut à gauche", f.ComboBox_Filigrane.Items(1))
             Assert.True(f.FrançaisToolStripMenuItem1.Checked)
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Sub ProcessPriority_MenuSavesNivProcessus()
-        Dim f As Form1 = OpenForm1()
-        Try
+        Using f As Form1 = OpenForm1()
             f.HautToolStripMenuItem.PerformClick()
             Assert.Equal(0, Global.ImagesMixer.My.MySettings.Default.Niv_Processus)
             f.BasToolStripMenuItem.PerformClick()
             Assert.Equal(2, Global.ImagesMixer.My.MySettings.Default.Niv_Processus)
             f.NormalToolStripMenuItem.PerformClick()
             Assert.Equal(1, Global.ImagesMixer.My.MySettings.Default.Niv_Processus)
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
@@ -72,8 +60,7 @@ Public Class FormTests
         File.WriteAllText(notes, "x")
         Directory.CreateDirectory(Path.Combine(dir, "sub"))
         MakeImage(Path.Combine(dir, "sub", "c.bmp"), 8, 8, Color.Red, ImageFormat.Bmp)
-        Dim f As Form1 = OpenForm1()
-        Try
+        Using f As Form1 = OpenForm1()
             Drop(f.Button_Select, a, notes, b)
             Assert.Equal("0/2", f.ToolStripStatusLabel_Nb.Text)
             Assert.True(f.Button_Mixer.Enabled)
@@ -86,17 +73,14 @@ Public Class FormTests
             File.WriteAllText(Path.Combine(empty, "notes.txt"), "x")
             Drop(f.Button_Select, empty)
             Assert.Equal("0/0", f.ToolStripStatusLabel_Nb.Text)
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Sub ChooseLogo_DroppedFileIsPreviewedAndFolderIgnored()
         Dim dir As String = NewFolder()
         Dim logo As String = MakeImage(Path.Combine(dir, "logo.png"), 30, 20, Color.Blue, ImageFormat.Png)
-        Dim f As Form1 = OpenForm1()
-        Try
+        Using f As Form1 = OpenForm1()
             Drop(f.PictureBox_Logo, logo)
             Assert.Equal(New Size(30, 20), f.PictureBox_Logo.Image.Size)
 
@@ -107,15 +91,12 @@ Public Class FormTests
             f.CheckBox_45.Checked = True
             Drop(f.PictureBox_Logo, logo)
             Assert.False(f.CheckBox_45.Checked)
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Sub About_TitleAndTextInChosenLanguage()
-        Dim f As Form1 = OpenForm1()
-        Try
+        Using f As Form1 = OpenForm1()
             f.AnglaisToolStripMenuItem1.PerformClick()
             f.AProposToolStripMenuItem.PerformClick()
             Application.DoEvents()
@@ -124,8 +105,6 @@ Public Class FormTests
             Assert.Equal(lang(25), about.Label_Description.Text)
             Assert.StartsWith("Tool batch of images", about.Label_Description.Text)
             about.Close()
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 End Class

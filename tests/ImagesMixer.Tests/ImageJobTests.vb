@@ -34,8 +34,7 @@ Public Class ImageJobTests
     <Fact>
     Sub Convert_WritesChosenFormatAndGifToPngKeepsAlpha()
         Dim gif As String = MakeImage(Path.Combine(source, "b.gif"), 20, 10, Color.Green, ImageFormat.Gif)
-        Dim f As Form1 = OpenForm1()
-        Try
+        Using f As Form1 = OpenForm1()
             f.CheckBox_Convert.Checked = True
             f.ComboBox_Convertir.SelectedIndex = 0
             Run(f, Image("a.png", 20, 10))
@@ -48,56 +47,44 @@ Public Class ImageJobTests
             f.ComboBox_Convertir.SelectedIndex = 3
             Run(f, gif)
             Assert.Equal("PNG True", Identify(Path.Combine(outDir, "b.png"), "%m %A"))
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Sub Resize_FitsInsideChosenSizeKeepingAspect()
-        Dim f As Form1 = OpenForm1()
-        Try
+        Using f As Form1 = OpenForm1()
             f.CheckBox_Redim.Checked = True
             f.ComboBox_Redim.SelectedIndex = 0
             Run(f, Image("wide.png", 400, 200), Image("tall.png", 100, 400))
             Assert.Equal("160x80", Identify(Path.Combine(outDir, "wide.png"), "%wx%h"))
             Assert.Equal("40x160", Identify(Path.Combine(outDir, "tall.png"), "%wx%h"))
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Sub Rename_NumbersFromStartAndMovesStartOn()
-        Dim f As Form1 = OpenForm1()
-        Try
+        Using f As Form1 = OpenForm1()
             f.CheckBox_Renommer.Checked = True
             Run(f, Image("x.png", 4, 4), Image("y.png", 4, 4))
             Assert.Equal({"img_001.png", "img_002.png"}, Directory.GetFiles(outDir).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
             Assert.Equal(3D, f.NumericUpDown_Start_Digit.Value)
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Sub Watermark_StampsLogoAtChosenLocation()
-        Dim f As Form1 = Watermark(Image("logo.png", 20, 20, "Red"), 1, 0, 1)
-        Try
+        Using f As Form1 = Watermark(Image("logo.png", 20, 20, "Red"), 1, 0, 1)
             Run(f, Image("photo.png", 200, 100))
             Dim result As String = Path.Combine(outDir, "photo.png")
             Assert.Equal("srgb(255,0,0)", Pixel(result, 9, 9))
             Assert.Equal("srgb(255,255,255)", Pixel(result, 100, 50))
             Assert.Equal("srgb(255,255,255)", Pixel(result, 194, 94))
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Sub Watermark_AllStampsNineLocations()
-        Dim f As Form1 = Watermark(Image("logo.png", 20, 20, "Red"), 0, 0, 1)
-        Try
+        Using f As Form1 = Watermark(Image("logo.png", 20, 20, "Red"), 0, 0, 1)
             Run(f, Image("photo.png", 200, 100))
             Dim result As String = Path.Combine(outDir, "photo.png")
             For Each p As Point In {New Point(9, 9), New Point(100, 9), New Point(190, 9), New Point(9, 50), New Point(100, 50),
@@ -105,23 +92,18 @@ Public Class ImageJobTests
                 Assert.Equal("srgb(255,0,0)", Pixel(result, p.X, p.Y))
             Next
             Assert.Equal("srgb(255,255,255)", Pixel(result, 50, 30))
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Sub Watermark_FullSizeIsStretchedAndOpacityFades()
-        Dim f As Form1 = Watermark(Image("logo.png", 20, 20, "Red"), 1, 9, 2)
-        Try
+        Using f As Form1 = Watermark(Image("logo.png", 20, 20, "Red"), 1, 9, 2)
             Run(f, Image("photo.png", 200, 100))
             Dim result As String = Path.Combine(outDir, "photo.png")
             Dim faded As String = Pixel(result, 20, 20)
             Assert.Equal(faded, Pixel(result, 180, 80))
             Assert.Matches("^srgb\(255,12[78],12[78]\)$", faded)
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
@@ -135,27 +117,23 @@ Public Class ImageJobTests
             bmp.Save(logo, ImageFormat.Png)
         End Using
         ' Blue was picked on the preview in an earlier session and saved.
-        Dim f As Form1 = Watermark(logo, 1, 9, 2, Sub(s)
-                                                       s.b_change_color = True
-                                                       s.Color_R = 0
-                                                       s.Color_G = 0
-                                                       s.Color_B = 255
-                                                   End Sub)
-        Try
+        Using f As Form1 = Watermark(logo, 1, 9, 2, Sub(s)
+                                                         s.b_change_color = True
+                                                         s.Color_R = 0
+                                                         s.Color_G = 0
+                                                         s.Color_B = 255
+                                                     End Sub)
             Assert.Equal(Color.FromArgb(0, 0, 255), f.PictureBox_Logo.BackColor)
             Run(f, Image("photo.png", 200, 100))
             Dim result As String = Path.Combine(outDir, "photo.png")
             Assert.Matches("^srgb\(255,12[78],12[78]\)$", Pixel(result, 100, 20))
             Assert.Equal("srgb(255,255,255)", Pixel(result, 100, 80))
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Sub Logo45_WritesRotatedCopyAndWatermarkUsesIt()
-        Dim f As Form1 = Watermark(Image("wide.png", 40, 20, "Red"), 1, 0, 1)
-        Try
+        Using f As Form1 = Watermark(Image("wide.png", 40, 20, "Red"), 1, 0, 1)
             Raise(f.CheckBox_45, "OnClick", EventArgs.Empty)
             Dim rotated As String = Path.Combine(desk, "Watermark", "wide_45.png")
             Assert.Equal(Identify(rotated, "%wx%h"), f.PictureBox_Logo.Image.Width & "x" & f.PictureBox_Logo.Image.Height)
@@ -166,15 +144,12 @@ Public Class ImageJobTests
             Dim result As String = Path.Combine(outDir, "photo.png")
             Assert.Equal("srgb(255,0,0)", Pixel(result, 10, 10))
             Assert.Equal("srgb(255,255,255)", Pixel(result, 20, 10))
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Sub AnimatedGif_CombinesFramesAndViewerOpensAtItsSize()
-        Dim f As Form1 = Watermark(Image("logo.png", 20, 20, "Red"), 1, 0, 1)
-        Try
+        Using f As Form1 = Watermark(Image("logo.png", 20, 20, "Red"), 1, 0, 1)
             f.CheckBox_AnimGIF.Checked = True
             Run(f, Image("1.png", 200, 100), Image("2.png", 200, 100, "Green"), Image("3.png", 200, 100, "Blue"))
             Dim gifDir As String = Path.Combine(desk, "gif")
@@ -193,8 +168,6 @@ Public Class ImageJobTests
             f.ImageGIFToolStripMenuItem.PerformClick()
             Assert.Throws(Of ArgumentException)(Function() shown.Width)
             viewer.Close()
-        Finally
-            f.Dispose()
-        End Try
+        End Using
     End Sub
 End Class
